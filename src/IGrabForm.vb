@@ -51,10 +51,11 @@ Public Class IGrabForm
         For Each iPodArtistFolder As String In iPodArtistFolders
             Dim iPodArtistSongs As String() = Directory.GetFiles(iPodArtistFolder)
             For Each iPodArtistSong As String In iPodArtistSongs
-                If isMP3File(iPodArtistSong) Then musicFilesLocations(counter) = iPodArtistSong
-                ' The counter advances for every file, not just matches. It only stays aligned
-                ' with the grid rows because isMP3File returns True for every path.
-                counter += 1
+                ' The counter advances only for the files stored, keeping slot N on grid row N.
+                If isMP3File(iPodArtistSong) Then
+                    musicFilesLocations(counter) = iPodArtistSong
+                    counter += 1
+                End If
                 Application.DoEvents()
             Next
         Next
@@ -67,9 +68,9 @@ Public Class IGrabForm
         browseFile.Title = "Location to place files..."
         browseFile.FileName = "browse to location"
         If browseFile.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' GetPath keeps the trailing backslash, for example "C:\Out\browse to location" gives
+            ' GetPath keeps the trailing separator, for example "C:\Out\browse to location" gives
             ' "C:\Out\". Every target path is built by plain concatenation and relies on that
-            ' backslash.
+            ' separator.
             LocationTextBox.Text = GetPath(browseFile.FileName)
             GrabMusicLocation = LocationTextBox.Text
         End If
@@ -181,7 +182,7 @@ nextFile:
 #Region " Functions / Subroutines "
 
     Private Function isMP3File(ByVal fullPath As String) As Boolean
-        Return True
+        Return Path.GetExtension(fullPath).ToLower = ".mp3"
     End Function
 
     Private Sub GetFolderLocation(ByVal folderName As String, ByVal directoryName As String)
@@ -205,11 +206,11 @@ nextFile:
 
         fullPath = StrReverse(fullPath)
 
-        ' After the loop, currentHit is the count of characters after the last backslash. For
-        ' "C:\a\song.mp3" it is 8, giving "song.mp3". With no backslash, the whole string is
+        ' After the loop, currentHit is the count of characters after the last directory separator.
+        ' For "C:\a\song.mp3" it is 8, giving "song.mp3". With no separator, the whole string is
         ' returned.
         For currentHit = 1 To fullPath.Length
-            If Mid(fullPath, currentHit, 1) = "\" Then
+            If Mid(fullPath, currentHit, 1) = Path.DirectorySeparatorChar Then
                 currentHit -= 1
                 Exit For
             End If
