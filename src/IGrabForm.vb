@@ -26,8 +26,12 @@ Public Class IGrabForm
         'Proceed
         SearchingMusicLabel.Visible = True
         ' If no folder named "music" exists below the startup path, foundFolderLocation keeps its
-        ' previous value.
+        ' previous value. While it is still empty there is nothing to list.
         GetFolderLocation("music", Application.StartupPath)
+        If foundFolderLocation = "" Then
+            SearchingMusicLabel.Visible = False
+            Exit Sub
+        End If
 
         ' Only files exactly one folder level below the music folder are listed.
         Dim iPodArtistFolders As String() = Directory.GetDirectories(foundFolderLocation)

@@ -14,4 +14,12 @@ Public Class SearchTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SearchWithNoMusicFolderListsNothing()
+        Using form As New IGrab.IGrabForm()
+            form.Show()
+            Assert.Empty(StandInIPod.Search(form).Rows)
+        End Using
+    End Sub
+
 End Class
