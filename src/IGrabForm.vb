@@ -33,6 +33,10 @@ Public Class IGrabForm
             Exit Sub
         End If
 
+        ' Search and Grab stay off until the grid rows and their paths are both filled.
+        SearchMusicButton.Enabled = False
+        GrabMusicButton.Enabled = False
+
         ' Only files exactly one folder level below the music folder are listed.
         Dim iPodArtistFolders As String() = Directory.GetDirectories(foundFolderLocation)
         For Each iPodArtistFolder As String In iPodArtistFolders
@@ -41,8 +45,7 @@ Public Class IGrabForm
                 If isMP3File(iPodArtistSong) Then
                     Dim row As String() = {GetMP3Title(iPodArtistSong), GetMP3Artist(iPodArtistSong), GetName(iPodArtistSong)}
                     SongsDataView.Rows.Add(row)
-                    ' DoEvents repaints the form during the scan, but it also lets other button
-                    ' clicks run in the middle of the loop.
+                    ' DoEvents repaints the form during the scan.
                     Application.DoEvents()
                 End If
             Next
@@ -64,6 +67,8 @@ Public Class IGrabForm
             Next
         Next
 
+        SearchMusicButton.Enabled = True
+        GrabMusicButton.Enabled = True
         SearchingMusicLabel.Visible = False
     End Sub
 
@@ -92,6 +97,8 @@ Public Class IGrabForm
         Dim foldercmp As Boolean = True
         Dim songLocations As String = ""
         GrabbingMusicLabel.Visible = True
+        ' A search during the grab would clear the rows and their selection.
+        SearchMusicButton.Enabled = False
 
         For index As Integer = 0 To SongsDataView.Rows.Count - 1
             ' The path is looked up by grid row index, so rows must not be added or removed
@@ -174,6 +181,7 @@ nextFile:
             Application.DoEvents()
         Next
 
+        SearchMusicButton.Enabled = True
         GrabbingMusicLabel.Visible = False
     End Sub
 

@@ -63,4 +63,34 @@ Public Class GrabTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ClicksDuringASearchOrGrabChangeNothing()
+        Dim target As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(target)
+        Try
+            Using iPod As New StandInIPod(), form As New IGrab.IGrabForm()
+                form.Show()
+                GetType(IGrab.IGrabForm).GetField("GrabMusicLocation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, target)
+                Dim search As Button = CType(form.Controls.Find("SearchMusicButton", True)(0), Button)
+                Dim grab As Button = CType(form.Controls.Find("GrabMusicButton", True)(0), Button)
+
+                ' Clicks queued now run at the first DoEvents of the search or grab; EndInvoke rethrows
+                ' what the queued grab threw.
+                Dim grabbing As IAsyncResult = form.BeginInvoke(New Action(AddressOf grab.PerformClick))
+                form.BeginInvoke(New Action(AddressOf search.PerformClick))
+                Dim grid As DataGridView = StandInIPod.Search(form)
+                form.EndInvoke(grabbing)
+                Assert.Equal(4, grid.Rows.Count)
+                Assert.Empty(Directory.GetFiles(target))
+
+                grid.SelectAll()
+                form.BeginInvoke(New Action(AddressOf search.PerformClick))
+                grab.PerformClick()
+                Assert.Equal(4, Directory.GetFiles(target).Length)
+            End Using
+        Finally
+            Directory.Delete(target, True)
+        End Try
+    End Sub
+
 End Class
