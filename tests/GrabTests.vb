@@ -16,6 +16,11 @@ Public Class GrabTests
         CType(form.Controls.Find(radioName, True)(0), RadioButton).Checked = True
     End Sub
 
+    ' The Save dialog is modal: the location it would choose is set directly.
+    Private Shared Sub ChooseLocation(ByVal form As IGrab.IGrabForm, ByVal target As String)
+        GetType(IGrab.IGrabForm).GetField("GrabMusicLocation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, target)
+    End Sub
+
     <Fact>
     Public Sub GrabCopiesSelectedSongsNamedAsChosenAndSkipsExistingTargets()
         Dim target As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & Path.DirectorySeparatorChar
@@ -24,8 +29,7 @@ Public Class GrabTests
             Using iPod As New StandInIPod(), form As New IGrab.IGrabForm()
                 form.Show()
                 Dim grid As DataGridView = StandInIPod.Search(form)
-                ' The Save dialog is modal: the chosen location is set directly.
-                GetType(IGrab.IGrabForm).GetField("GrabMusicLocation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, target)
+                ChooseLocation(form, target)
                 Dim all As String() = {"AAAA.mp3", "BBBB.MP3", "CCCC.mp3", "DDDD.mp3"}
 
                 Mode(form, False)
@@ -70,7 +74,7 @@ Public Class GrabTests
         Try
             Using iPod As New StandInIPod(), form As New IGrab.IGrabForm()
                 form.Show()
-                GetType(IGrab.IGrabForm).GetField("GrabMusicLocation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, target)
+                ChooseLocation(form, target)
                 Dim search As Button = CType(form.Controls.Find("SearchMusicButton", True)(0), Button)
                 Dim grab As Button = CType(form.Controls.Find("GrabMusicButton", True)(0), Button)
 
