@@ -92,10 +92,10 @@ Public Class IGrabForm
 
         Dim songTitle As String = ""
         Dim songArtist As String = ""
-        Dim songCheckTitle As Char
-        Dim filecmp As Boolean = True
-        Dim foldercmp As Boolean = True
-        Dim songLocations As String = ""
+        Dim invalidChar As Char
+        Dim titleIsSafe As Boolean = True
+        Dim artistIsSafe As Boolean = True
+        Dim songLocation As String = ""
         GrabbingMusicLabel.Visible = True
         ' A search during the grab would clear the rows and their selection.
         SearchMusicButton.Enabled = False
@@ -103,7 +103,7 @@ Public Class IGrabForm
         For index As Integer = 0 To SongsDataView.Rows.Count - 1
             ' The path is looked up by grid row index, so rows must not be added or removed
             ' between a search and a grab.
-            songLocations = musicFilesLocations(index)
+            songLocation = musicFilesLocations(index)
 
             If Not SongsDataView.Item(0, index).Selected Then GoTo nextFile
 
@@ -111,38 +111,38 @@ Public Class IGrabForm
                 songTitle = GetMP3Title(musicFilesLocations(index))
                 songArtist = GetMP3Artist(musicFilesLocations(index))
                 ' The flags live outside the loop, so they are reset for each song.
-                filecmp = True
-                foldercmp = True
+                titleIsSafe = True
+                artistIsSafe = True
 
                 'Only Title
                 If TMusicRadioButton.Checked = True Then
-                    For Each songCheckTitle In Path.GetInvalidFileNameChars
-                        If songTitle.IndexOf(songCheckTitle) <> -1 Then
-                            filecmp = False
+                    For Each invalidChar In Path.GetInvalidFileNameChars
+                        If songTitle.IndexOf(invalidChar) <> -1 Then
+                            titleIsSafe = False
                         End If
                         Application.DoEvents()
                     Next
 
-                    If filecmp = True Then
+                    If titleIsSafe = True Then
                         ' An existing target is skipped, never overwritten.
-                        If Not File.Exists(GrabMusicLocation & songTitle & "." & GetExtension(songLocations)) Then
-                            File.Copy(songLocations, GrabMusicLocation & songTitle & "." & GetExtension(songLocations))
+                        If Not File.Exists(GrabMusicLocation & songTitle & "." & GetExtension(songLocation)) Then
+                            File.Copy(songLocation, GrabMusicLocation & songTitle & "." & GetExtension(songLocation))
                         End If
                     Else
-                        If Not File.Exists(GrabMusicLocation & GetName(songLocations)) Then
-                            File.Copy(songLocations, GrabMusicLocation & GetName(songLocations))
+                        If Not File.Exists(GrabMusicLocation & GetName(songLocation)) Then
+                            File.Copy(songLocation, GrabMusicLocation & GetName(songLocation))
                         End If
                     End If
                 End If
 
                 If TAMusicRadioButton.Checked Or ATMusicRadioButton.Checked Then
                     'Make foldername and filename safe
-                    For Each songCheckTitle In Path.GetInvalidFileNameChars
-                        If songTitle.IndexOf(songCheckTitle) <> -1 Then
-                            filecmp = False
+                    For Each invalidChar In Path.GetInvalidFileNameChars
+                        If songTitle.IndexOf(invalidChar) <> -1 Then
+                            titleIsSafe = False
                         End If
-                        If songArtist.IndexOf(songCheckTitle) <> -1 Then
-                            foldercmp = False
+                        If songArtist.IndexOf(invalidChar) <> -1 Then
+                            artistIsSafe = False
                         End If
 
                         Application.DoEvents()
@@ -150,30 +150,30 @@ Public Class IGrabForm
 
                     ' A part containing an invalid character is blanked. A bad artist with title
                     ' "Song" under Title - Artist gives "Song - .mp3".
-                    If filecmp = False Then songTitle = ""
-                    If foldercmp = False Then songArtist = ""
+                    If titleIsSafe = False Then songTitle = ""
+                    If artistIsSafe = False Then songArtist = ""
 
                     If songArtist = "" And songTitle = "" Then
-                        If Not File.Exists(GrabMusicLocation & GetName(songLocations)) Then
-                            File.Copy(songLocations, GrabMusicLocation & GetName(songLocations))
+                        If Not File.Exists(GrabMusicLocation & GetName(songLocation)) Then
+                            File.Copy(songLocation, GrabMusicLocation & GetName(songLocation))
                         End If
                     Else
                         If ATMusicRadioButton.Checked Then
-                            If Not File.Exists(GrabMusicLocation & songArtist & " - " & songTitle & "." & GetExtension(songLocations)) Then
-                                File.Copy(songLocations, GrabMusicLocation & songArtist & " - " & songTitle & "." & GetExtension(songLocations))
+                            If Not File.Exists(GrabMusicLocation & songArtist & " - " & songTitle & "." & GetExtension(songLocation)) Then
+                                File.Copy(songLocation, GrabMusicLocation & songArtist & " - " & songTitle & "." & GetExtension(songLocation))
                             End If
                         End If
 
                         If TAMusicRadioButton.Checked Then
-                            If Not File.Exists(GrabMusicLocation & songTitle & " - " & songArtist & "." & GetExtension(songLocations)) Then
-                                File.Copy(songLocations, GrabMusicLocation & songTitle & " - " & songArtist & "." & GetExtension(songLocations))
+                            If Not File.Exists(GrabMusicLocation & songTitle & " - " & songArtist & "." & GetExtension(songLocation)) Then
+                                File.Copy(songLocation, GrabMusicLocation & songTitle & " - " & songArtist & "." & GetExtension(songLocation))
                             End If
                         End If
                     End If
                 End If
             Else
-                If Not File.Exists(GrabMusicLocation & GetName(songLocations)) Then
-                    File.Copy(songLocations, GrabMusicLocation & GetName(songLocations))
+                If Not File.Exists(GrabMusicLocation & GetName(songLocation)) Then
+                    File.Copy(songLocation, GrabMusicLocation & GetName(songLocation))
                 End If
             End If
 
