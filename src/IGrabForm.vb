@@ -237,15 +237,15 @@ nextFile:
     End Function
 
     Private Function GetExtension(ByVal fullpath As String) As String
-        Dim filename As String = ""
+        Dim reversedExtension As String = ""
         Dim currentHit As Integer
         ' The index of the first dot in the reversed string equals the extension length. For
         ' "song.mp3" it is 3, giving "mp3" without the dot. A path with no dot gives -1, and Mid
         ' rejects that length.
         currentHit = StrReverse(fullpath).IndexOf(".")
 
-        filename = Mid(StrReverse(fullpath), 1, currentHit)
-        Return StrReverse(filename)
+        reversedExtension = Mid(StrReverse(fullpath), 1, currentHit)
+        Return StrReverse(reversedExtension)
     End Function
 
     Private Function GetMP3Title(ByVal fullPath As String) As String
